@@ -1,4 +1,3 @@
-Imports System.Windows.Forms
 
 Public Class ControlsTests
 
@@ -35,6 +34,8 @@ Public Class ControlsTests
                 .NnsMode = NnsTextBox.NnsTextBox.USE_MODE.MODE_TERMINAL_DATE,
                 .NnsFormat = "0000/00/00", .NnsExitCheck = True, .NnsMsg = "入力の日付が正しくありません"}
             frm.Controls.Add(txt)
+            frm.Show()
+            frm.ActiveControl = txt
             txt.Text = "20150101"
             Assert.True(frm.ValidateChildren())
             Assert.Equal("2015/01/01", txt.Text)

@@ -41,6 +41,7 @@ Public Class NnsTextBox
     Private Shared mencSJIS As Encoding = fncSJIS()
     Private mstrOld As String = ""      '最後に受け付けた内容
     Private mblnBack As Boolean         '戻し中
+    Private mblnEntered As Boolean      '入ってから抜けるまで
 
     Private Shared Function fncSJIS() As Encoding
         Try
@@ -102,16 +103,19 @@ Public Class NnsTextBox
 
     Protected Overrides Sub OnEnter(e As EventArgs)
         MyBase.OnEnter(e)
+        mblnEntered = True
         If NnsSelAll Then SelectAll()
     End Sub
 
-    ' 抜ける時の日付チェック。正しくなければ NnsMsg を出してフォーカスを留める。
+    ' 抜ける時の日付チェック。正しくなければ NnsMsg を出してフォーカスを留める。Only a box that was entered is
+    ' checked: Mono validates every box when the form closes, and a box never entered is not being left.
     Protected Overrides Sub OnValidating(e As CancelEventArgs)
-        If NnsMode = USE_MODE.MODE_TERMINAL_DATE AndAlso NnsExitCheck AndAlso Not fncDateChk() Then
+        If mblnEntered AndAlso NnsMode = USE_MODE.MODE_TERMINAL_DATE AndAlso NnsExitCheck AndAlso Not fncDateChk() Then
             MsgBox(NnsMsg)
             e.Cancel = True
             Return
         End If
+        mblnEntered = False
         MyBase.OnValidating(e)
     End Sub
 

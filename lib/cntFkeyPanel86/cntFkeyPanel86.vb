@@ -24,6 +24,7 @@ Public Class cntFkeyPanel86
     Private mlblKey(C_KEYS) As Label
 
     Public Sub New()
+        SuspendLayout()
         mlblMsg.BorderStyle = BorderStyle.Fixed3D
         mlblMsg.BackColor = Color.White
         mlblMsg.TextAlign = ContentAlignment.MiddleLeft
@@ -37,6 +38,7 @@ Public Class cntFkeyPanel86
             Controls.Add(mlblKey(intKey))
         Next
         mcntFP_Init()
+        ResumeLayout()
     End Sub
 
     ''' <summary>全キーを無効・空白にし、メッセージを消す。</summary>
@@ -85,9 +87,10 @@ Public Class cntFkeyPanel86
         cntFkey_Down_Chk(CInt(CType(sender, Label).Tag))
     End Sub
 
-    ' メッセージ行は高さの 4 割、残りにキーを 12 等分で並べる。
-    Protected Overrides Sub OnResize(e As EventArgs)
-        MyBase.OnResize(e)
+    ' メッセージ行は高さの 4 割、残りにキーを 12 等分で並べる。Laid out in OnLayout, which runs after the
+    ' form's scaling, so the keys are not scaled twice.
+    Protected Overrides Sub OnLayout(e As LayoutEventArgs)
+        MyBase.OnLayout(e)
         Dim intMsgH As Integer = Height * 4 \ 10
         Dim intW As Integer = Width \ C_KEYS
         mlblMsg.SetBounds(0, 0, Width, intMsgH - 2)
