@@ -112,6 +112,7 @@ Public Class mFrm免税印刷
                 MsgBox("データベースに接続できませんでした。強制終了いたします。")
                 Exit Sub
             End If
+            blnDBOpen = True
         Else
             '開いている場合は、クラスをインスタンスしたものに接続情報を設定
             gobjCommDB.mcnnMate = gcnnMate

@@ -2,8 +2,8 @@ Imports mPosMrdParser
 
 Public Class MrdParserTests
     '自作の見本(TD3, チェックディジットは ICAO 9303 の規則で計算済み)
-    Private Const mstrLine1 As String = "P<USASMITH<<JOHN<PAUL<<<<<<<<<<<<<<<<<<<<<<<"
-    Private Const mstrLine2 As String = "X1234567<7USA8504124M3001019<<<<<<<<<<<<<<00"
+    Friend Const mstrLine1 As String = "P<USASMITH<<JOHN<PAUL<<<<<<<<<<<<<<<<<<<<<<<"
+    Friend Const mstrLine2 As String = "X1234567<7USA8504124M3001019<<<<<<<<<<<<<<00"
 
     <Fact>
     Public Sub ValidZoneGivesEachField()

@@ -16,11 +16,15 @@ Public Module TestDb
     Public Function NewSettingsFolder(Optional ByVal password As String = "mate") As String
         Dim folder As String = Path.Combine(Path.GetTempPath(), "frm-test-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(folder)
+        WriteSettings(folder, password)
+        Return folder
+    End Function
+
+    Public Sub WriteSettings(ByVal folder As String, Optional ByVal password As String = "mate")
         File.WriteAllText(Path.Combine(folder, clsCommDB.mclsCommDB.C_設定ファイル),
             "<?xml version=""1.0"" encoding=""utf-8""?><初期設定><会社>" & C_会社 & "</会社><店舗>7</店舗>" &
             "<UserId>mate</UserId><Password>" & password & "</Password><DataSource>127.0.0.1:55210/mate</DataSource></初期設定>")
-        Return folder
-    End Function
+    End Sub
 
     ''' <summary>
     ''' A common DB object whose settings are read and whose connection is open.
