@@ -7,43 +7,12 @@ Public Class MrdFactory
 
     Private Class clsMrdData
         Implements IMachineReadableData
-        Public mblnIsValid As Boolean
-        Public mstrNumber As String = ""
-        Public mstrType As String = ""
-        Public mstrNationality As String = ""
-        Public mstrFullname As String = ""
-        Public mstrDateOfBirth As String = ""
-
-        Public ReadOnly Property IsValid As Boolean Implements IMachineReadableData.IsValid
-            Get
-                Return mblnIsValid
-            End Get
-        End Property
-        Public ReadOnly Property Number As String Implements IMachineReadableData.Number
-            Get
-                Return mstrNumber
-            End Get
-        End Property
-        Public ReadOnly Property Type As String Implements IMachineReadableData.Type
-            Get
-                Return mstrType
-            End Get
-        End Property
-        Public ReadOnly Property Nationality As String Implements IMachineReadableData.Nationality
-            Get
-                Return mstrNationality
-            End Get
-        End Property
-        Public ReadOnly Property Fullname As String Implements IMachineReadableData.Fullname
-            Get
-                Return mstrFullname
-            End Get
-        End Property
-        Public ReadOnly Property DateOfBirth As String Implements IMachineReadableData.DateOfBirth
-            Get
-                Return mstrDateOfBirth
-            End Get
-        End Property
+        Public Property IsValid As Boolean Implements IMachineReadableData.IsValid
+        Public Property Number As String = "" Implements IMachineReadableData.Number
+        Public Property Type As String = "" Implements IMachineReadableData.Type
+        Public Property Nationality As String = "" Implements IMachineReadableData.Nationality
+        Public Property Fullname As String = "" Implements IMachineReadableData.Fullname
+        Public Property DateOfBirth As String = "" Implements IMachineReadableData.DateOfBirth
     End Class
 
     ''' <summary>
@@ -63,13 +32,13 @@ Public Class MrdFactory
             Return objData
         End If
 
-        objData.mstrType = strLine1.Substring(0, 2).Replace("<", "")
-        objData.mstrNumber = strLine2.Substring(0, 9).Replace("<", "")
-        objData.mstrNationality = strLine2.Substring(10, 3)
+        objData.Type = strLine1.Substring(0, 2).Replace("<", "")
+        objData.Number = strLine2.Substring(0, 9).Replace("<", "")
+        objData.Nationality = strLine2.Substring(10, 3)
         '姓<<名<ミドル<<< → "姓 名 ミドル"
-        objData.mstrFullname = Regex.Replace(strLine1.Substring(5), "<+", " ").Trim()
-        objData.mstrDateOfBirth = strLine2.Substring(13, 6)
-        objData.mblnIsValid = True
+        objData.Fullname = Regex.Replace(strLine1.Substring(5), "<+", " ").Trim()
+        objData.DateOfBirth = strLine2.Substring(13, 6)
+        objData.IsValid = True
         Return objData
     End Function
 
