@@ -101,6 +101,7 @@ Public Class mFrm免税印刷
 
         If Not gobjCommDB.pfc共通開始(Nothing) Then
             MsgBox("プログラム開始できませんでした。強制終了いたします。")
+            Me.Close()
             Exit Sub
         End If
 
@@ -110,6 +111,7 @@ Public Class mFrm免税印刷
             If Not gobjCommDB.pfcDBOpen() Then
                 '//DBに接続できない場合は終了
                 MsgBox("データベースに接続できませんでした。強制終了いたします。")
+                Me.Close()
                 Exit Sub
             End If
             blnDBOpen = True

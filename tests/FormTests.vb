@@ -138,12 +138,15 @@ Public Class FormTests
 
     <Fact>
     Public Sub OpenWithoutSettingsOrDatabaseShowsAMessage()
+        Dim frm As mFrm免税印刷 = Nothing
         File.Delete(Path.Combine(mstrPath, clsCommDB.mclsCommDB.C_設定ファイル))
-        Assert.Equal("プログラム開始できませんでした。強制終了いたします。", MessageOf(Sub() OpenForm()))
+        Assert.Equal("プログラム開始できませんでした。強制終了いたします。", MessageOf(Sub() frm = OpenForm()))
+        Assert.True(frm.IsDisposed)
 
         WriteSettings(mstrPath, "wrong")
         mobjCommDB = New clsCommDB.mclsCommDB
-        Assert.Equal("データベースに接続できませんでした。強制終了いたします。", MessageOf(Sub() OpenForm()))
+        Assert.Equal("データベースに接続できませんでした。強制終了いたします。", MessageOf(Sub() frm = OpenForm()))
+        Assert.True(frm.IsDisposed)
         Assert.Equal(ConnectionState.Closed, mobjCommDB.mcnnMate.State)
     End Sub
 
