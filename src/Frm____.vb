@@ -381,10 +381,12 @@ Public Class mFrm免税印刷
             txtNationality.Text = mrd.Nationality
             txtName.Text = mrd.Fullname
             Dim dob As DateTime
-            ' The machine-readable birth date has a two-digit year, and the century is always
-            ' taken as 19: "850412" becomes 1985/04/12. A value that does not parse leaves the
-            ' birth date blank, but the parse still counts as successful.
-            If DateTime.TryParseExact(String.Format("19{0}", mrd.DateOfBirth), "yyyyMMdd", Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.AssumeUniversal, dob) Then
+            ' The machine-readable birth date has a two-digit year, taken as the latest such year
+            ' up to this one: in 2026 "850412" becomes 1985/04/12 and "050412" 2005/04/12. A value
+            ' that does not parse leaves the birth date blank, but the parse still counts as successful.
+            Dim culture As Globalization.CultureInfo = CType(Globalization.CultureInfo.InvariantCulture.Clone(), Globalization.CultureInfo)
+            culture.Calendar.TwoDigitYearMax = DateTime.Today.Year
+            If DateTime.TryParseExact(mrd.DateOfBirth, "yyMMdd", culture, Globalization.DateTimeStyles.None, dob) Then
                 txtDateOfBirth.Text = dob.ToString("yyyy/MM/dd")
             Else
                 txtDateOfBirth.Text = String.Empty

@@ -165,6 +165,14 @@ Public Class FormTests
         Assert.Equal("パスポートデータの解析に失敗しました。", Panel(frm).mcntFPstrMsg)
         Assert.Equal("", Ctl(Of TextBox)(frm, "txtPassportData").Text)
         Assert.Equal("X1234567", Ctl(Of Label)(frm, "lblNo").Text)
+
+        ' Born in 2000 or later, scanned west of UTC.
+        Environment.SetEnvironmentVariable("TZ", "America/New_York")
+        TimeZoneInfo.ClearCachedData()
+        Scan(frm, "txtPassportData", MrdParserTests.mstrLine1 & "X1234567<7USA0504128M3001019<<<<<<<<<<<<<<08")
+        Environment.SetEnvironmentVariable("TZ", Nothing)
+        TimeZoneInfo.ClearCachedData()
+        Assert.Equal("2005/04/12", Ctl(Of Label)(frm, "lblDateOfBirth").Text)
     End Sub
 
     <Fact>
