@@ -449,8 +449,8 @@ Public Class mFrm免税印刷
                     txtNo.Focus()
                 End If
             Case C_F選択
-                ' The form closes after any run that passes the number check, including a run with
-                ' nothing printed.
+                ' The form closes after any run that passes the number check and the slip update,
+                ' including a run with nothing printed.
                 If PrintReport() Then
                     Me.Close()
                 End If
@@ -509,7 +509,12 @@ Public Class mFrm免税印刷
             CntFP.Refresh()
         Else
             'URTZMのMEN_STATE,MEN_STATE_CDの設定
-            UpdateUrtzmState(data.Nationality)
+            If Not UpdateUrtzmState(data.Nationality) Then
+                CntFP.mcntFPstrMsg = "伝票の更新に失敗しました。処理を中止します。"
+                CntFP.cntsubFP_Disp(C_F印刷)
+                CntFP.Refresh()
+                Return False
+            End If
 
             Dim rpt1 As New rpt購入記録票
             rpt1.TaxFreeData = data
