@@ -11,12 +11,12 @@ Public Class mFrm免税印刷
     ' Ｆキー状態定数(FKey(n)をTrue（状態）にすると表示～)
     Private Const C_F終了 As Integer = 1
     Private Const C_F中止 As Integer = 3
-    Private Const C_F印刷 As Integer = 5
-    Private Const C_F即印刷 As Integer = 6
+    Private Const C_F表示 As Integer = 5
+    Private Const C_F即印字 As Integer = 6
     Private Const C_FＰＤＦ As Integer = 7
     Private Const C_FＣＳＶ As Integer = 8
-    Private Const C_F検索 As Integer = 11
-    Private Const C_F選択 As Integer = 12
+    Private Const C_F切替 As Integer = 11
+    Private Const C_F印刷 As Integer = 12
 
     ''' <summary>
     ''' These five keys identify the slip that is queried, printed and updated. DDate is in yyyymmdd
@@ -151,7 +151,7 @@ Public Class mFrm免税印刷
                         Sub(_sender As Object, _e As KeyEventArgs)
                             SelectNextControl(ActiveControl, Not _e.Shift, True, True, True)
                             CntFP.mcntFPstrMsg = ""
-                            CntFP.cntsubFP_Disp(C_F印刷)
+                            CntFP.cntsubFP_Disp(C_F表示)
                             CntFP.Refresh()
                         End Sub
                     )
@@ -174,7 +174,7 @@ Public Class mFrm免税印刷
                                     txtPassportData.Focus()
                                 End If
                             End If
-                            CntFP.cntsubFP_Disp(C_F印刷)
+                            CntFP.cntsubFP_Disp(C_F表示)
                             CntFP.Refresh()
                         End Sub
                     )
@@ -188,7 +188,7 @@ Public Class mFrm免税印刷
                                 CntFP.mcntFPstrMsg = "パスポートデータの解析に失敗しました。"
                                 txtPassportData.Clear()
                             End If
-                            CntFP.cntsubFP_Disp(C_F印刷)
+                            CntFP.cntsubFP_Disp(C_F表示)
                             CntFP.Refresh()
                         End Sub
                     )
@@ -314,16 +314,16 @@ Public Class mFrm免税印刷
             .mcntFPcolBColor(C_F中止) = Color.LightPink
             .mcntFPcolFColor(C_F中止) = Color.Red
 
-            .mcntFPintF_FUNC(C_F印刷) = False
-            .mcntFPstrL_NAME(C_F印刷) = "F5"
-            .mcntFPstrB_NAME(C_F印刷) = "表示"
-            .mcntFPcolBColor(C_F印刷) = Color.LightGray
-            .mcntFPcolFColor(C_F印刷) = Color.Black
-            .mcntFPintF_FUNC(C_F即印刷) = False
-            .mcntFPstrL_NAME(C_F即印刷) = "F6"
-            .mcntFPstrB_NAME(C_F即印刷) = "即印字"
-            .mcntFPcolBColor(C_F即印刷) = Color.LightGray
-            .mcntFPcolFColor(C_F即印刷) = Color.Black
+            .mcntFPintF_FUNC(C_F表示) = False
+            .mcntFPstrL_NAME(C_F表示) = "F5"
+            .mcntFPstrB_NAME(C_F表示) = "表示"
+            .mcntFPcolBColor(C_F表示) = Color.LightGray
+            .mcntFPcolFColor(C_F表示) = Color.Black
+            .mcntFPintF_FUNC(C_F即印字) = False
+            .mcntFPstrL_NAME(C_F即印字) = "F6"
+            .mcntFPstrB_NAME(C_F即印字) = "即印字"
+            .mcntFPcolBColor(C_F即印字) = Color.LightGray
+            .mcntFPcolFColor(C_F即印字) = Color.Black
             .mcntFPintF_FUNC(C_FＰＤＦ) = False
             .mcntFPstrL_NAME(C_FＰＤＦ) = "F7"
             .mcntFPstrB_NAME(C_FＰＤＦ) = "ＰＤＦ"
@@ -335,20 +335,20 @@ Public Class mFrm免税印刷
             .mcntFPcolBColor(C_FＣＳＶ) = Color.LightGray
             .mcntFPcolFColor(C_FＣＳＶ) = Color.Black
 
-            .mcntFPintF_FUNC(C_F検索) = True
-            .mcntFPstrL_NAME(C_F検索) = "F11"
-            .mcntFPstrB_NAME(C_F検索) = "切替"
-            .mcntFPcolBColor(C_F検索) = Color.LightGray
-            .mcntFPcolFColor(C_F検索) = Color.Black
-            .mcntFPintF_FUNC(C_F選択) = True
-            .mcntFPstrL_NAME(C_F選択) = "F12"
-            .mcntFPstrB_NAME(C_F選択) = "印刷"
-            .mcntFPcolBColor(C_F選択) = Color.WhiteSmoke
-            .mcntFPcolFColor(C_F選択) = Color.DarkGreen
+            .mcntFPintF_FUNC(C_F切替) = True
+            .mcntFPstrL_NAME(C_F切替) = "F11"
+            .mcntFPstrB_NAME(C_F切替) = "切替"
+            .mcntFPcolBColor(C_F切替) = Color.LightGray
+            .mcntFPcolFColor(C_F切替) = Color.Black
+            .mcntFPintF_FUNC(C_F印刷) = True
+            .mcntFPstrL_NAME(C_F印刷) = "F12"
+            .mcntFPstrB_NAME(C_F印刷) = "印刷"
+            .mcntFPcolBColor(C_F印刷) = Color.WhiteSmoke
+            .mcntFPcolFColor(C_F印刷) = Color.DarkGreen
 
         End With
 
-        CntFP.cntsubFP_Disp(1) 'ファンクションキーの表示
+        CntFP.cntsubFP_Disp(C_F終了) 'ファンクションキーの表示
     End Sub
 
     '   ファンクションキー設定
@@ -434,11 +434,11 @@ Public Class mFrm免税印刷
                 ClearText()
                 SetInputMode(False)
                 CntFP.mcntFPstrMsg = ""
-                CntFP.cntsubFP_Disp(C_F印刷)
+                CntFP.cntsubFP_Disp(C_F表示)
                 CntFP.Refresh()
 
                 txtPassportData.Focus()
-            Case C_F検索
+            Case C_F切替
                 ' Passing the current Enabled flag flips the mode: enabled means scan mode, so the
                 ' call switches to manual. After the switch, Enabled reflects the new mode and
                 ' decides where focus goes.
@@ -448,7 +448,7 @@ Public Class mFrm免税印刷
                 Else
                     txtNo.Focus()
                 End If
-            Case C_F選択
+            Case C_F印刷
                 ' The form closes after any run that passes the number check and the slip update,
                 ' including a run with nothing printed.
                 If PrintReport() Then
@@ -490,13 +490,13 @@ Public Class mFrm免税印刷
         ' fills it.
         If String.IsNullOrWhiteSpace(txtNo.Text) Then
             CntFP.mcntFPstrMsg = "番号を入力して下さい。"
-            CntFP.cntsubFP_Disp(C_F印刷)
+            CntFP.cntsubFP_Disp(C_F表示)
             CntFP.Refresh()
             Return False
         End If
 
         CntFP.mcntFPstrMsg = "印刷中・・・"
-        CntFP.cntsubFP_Disp(C_F印刷)
+        CntFP.cntsubFP_Disp(C_F表示)
         CntFP.Refresh()
         Dim data As TaxFreeData = CreateTaxFreeData()
         Dim details As IList(Of TaxFreeDetail) = GetDetails()
@@ -505,13 +505,13 @@ Public Class mFrm免税印刷
         ' so the form closes.
         If details.Count = 0 Then
             CntFP.mcntFPstrMsg = "印刷する伝票はありません。処理を中止します。"
-            CntFP.cntsubFP_Disp(C_F印刷)
+            CntFP.cntsubFP_Disp(C_F表示)
             CntFP.Refresh()
         Else
             'URTZMのMEN_STATE,MEN_STATE_CDの設定
             If Not UpdateUrtzmState(data.Nationality) Then
                 CntFP.mcntFPstrMsg = "伝票の更新に失敗しました。処理を中止します。"
-                CntFP.cntsubFP_Disp(C_F印刷)
+                CntFP.cntsubFP_Disp(C_F表示)
                 CntFP.Refresh()
                 Return False
             End If
@@ -538,7 +538,7 @@ Public Class mFrm免税印刷
             GrapeCity.ActiveReports.PrintExtension.Print(rpt1.Document, False, False, False)
 
             CntFP.mcntFPstrMsg = "印刷処理完了"
-            CntFP.cntsubFP_Disp(C_F印刷)
+            CntFP.cntsubFP_Disp(C_F表示)
             CntFP.Refresh()
         End If
 
