@@ -414,10 +414,10 @@ Public Class mFrm免税印刷
     Private sellingPlace As String
     Private sellingPlace2 As String
 
-    '即印字
+    'パスポートデータで Enter
     Private PassPortDataKeyDownAction As Action(Of Object, KeyEventArgs)
 
-    '即印字２
+    'パスポートデータ２で Enter
     Private PassPortData2KeyDownAction As Action(Of Object, KeyEventArgs)
 
 
